@@ -1,14 +1,19 @@
+' The tests share one display and Console.Out, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Opens the IVIExample window as the program does, fills its boxes and clicks its buttons as a
 ''' person would, and reads and closes each message box that a click shows. The stand-in's lines
 ''' and the message boxes ("MsgBox caption: text") are read in the order they came.
 ''' </summary>
 Public Class Window
-	Public Form As New IVIExample
+	Public Form As IVIExample
 	Private Output As New StringWriter
 
-	Public Sub New()
+	''' <summary>Shows a new window, or takes the one that the program opened.</summary>
+	Public Sub New(Optional ByVal Opened As IVIExample = Nothing)
 		Console.SetOut(Output)
+		Form = If(Opened, New IVIExample)
 		Form.Show()
 		Application.DoEvents()
 	End Sub
@@ -17,16 +22,20 @@ Public Class Window
 		Return Form.Controls.Find(Name, True)(0)
 	End Function
 
-	''' <summary>Checks the radio button, or types the text into the box.</summary>
-	Public Sub Fill(ByVal Name As String, Optional ByVal Text As String = Nothing)
-		If TypeOf Box(Name) Is RadioButton Then
-			CType(Box(Name), RadioButton).Checked = True
-		Else
-			Box(Name).Text = Text
-		End If
+	''' <summary>Types "Name=Text" into the box, checks a radio button or clicks a button, in turn.</summary>
+	Public Sub Run(ByVal ParamArray Actions() As String)
+		For Each action As String In Actions
+			If InStr(action, "=") <> 0 Then
+				Box(Split(action, "=")(0)).Text = Split(action, "=", 2)(1)
+			ElseIf TypeOf Box(action) Is RadioButton Then
+				CType(Box(action), RadioButton).Checked = True
+			Else
+				Click(action)
+			End If
+		Next
 	End Sub
 
-	Public Sub Click(ByVal Name As String)
+	Private Sub Click(ByVal Name As String)
 		Dim closer As New Timer With {.Interval = 50}
 		AddHandler closer.Tick, AddressOf CloseMessageBox
 		closer.Start()
