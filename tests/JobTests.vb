@@ -33,6 +33,7 @@ Public Class JobTests
 		End Sub
 		look.Start()
 		IVIExample.Main()
+		look.Dispose()
 		Assert.Equal("IVI Example | GPIBType InternalClock StandardWaveform ImmTrig | SINusoid SQUare TRIangle RAMP | Frequency StandardWave ImmTrigLbl | Continuous triggers", defaults)
 	End Sub
 

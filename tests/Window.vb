@@ -13,9 +13,24 @@ Public Class Window
 	''' <summary>Shows a new window, or takes the one that the program opened.</summary>
 	Public Sub New(Optional ByVal Opened As IVIExample = Nothing)
 		Console.SetOut(Output)
+		' As when the program starts, no window of an earlier test is open.
+		For Each earlier As IVIExample In Application.OpenForms.OfType(Of IVIExample).Where(Function(open) open IsNot Opened).ToList()
+			earlier.Dispose()
+		Next
 		Form = If(Opened, New IVIExample)
 		Form.Show()
-		Application.DoEvents()
+		WaitUntilActive()
+	End Sub
+
+	''' <summary>
+	''' Waits, as a person would before the next click, until the window manager has made the window
+	''' the active one: when a message box closes, the program may call ActiveForm.Refresh() at once.
+	''' </summary>
+	Private Sub WaitUntilActive()
+		Dim since As Date = Now
+		Do Until System.Windows.Forms.Form.ActiveForm Is Form Or Now > since.AddSeconds(5)
+			Application.DoEvents()
+		Loop
 	End Sub
 
 	Public Function Box(ByVal Name As String) As Control
@@ -36,20 +51,24 @@ Public Class Window
 	End Sub
 
 	Private Sub Click(ByVal Name As String)
-		Dim closer As New Timer With {.Interval = 50}
-		AddHandler closer.Tick, AddressOf CloseMessageBox
-		closer.Start()
-		CType(Box(Name), Button).PerformClick()
-		closer.Stop()
+		Using closer As New Timer With {.Interval = 50}
+			AddHandler closer.Tick, AddressOf CloseMessageBox
+			closer.Start()
+			CType(Box(Name), Button).PerformClick()
+		End Using
 	End Sub
 
+	''' <summary>The timer stops while a box is read and closed, so that it does not tick inside.</summary>
 	Private Sub CloseMessageBox(ByVal sender As Object, ByVal e As EventArgs)
+		CType(sender, Timer).Stop()
 		For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
 			If open.GetType.Name = "MessageBoxForm" Then
 				Console.WriteLine("MsgBox " & open.Text & ": " & open.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(open))
 				open.Close()
+				WaitUntilActive()
 			End If
 		Next
+		CType(sender, Timer).Start()
 	End Sub
 
 	''' <summary>What was printed since the window opened, a line each.</summary>
