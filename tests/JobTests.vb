@@ -135,16 +135,15 @@ Public Class JobTests
 
 	<Fact>
 	Public Sub ShowsTheBoxesThatFit()
+		Dim boxes As String = "WaveformLabel StandardWave PointsLabel PointsData TraceFreqLbl Frequency ExtClkLabel ExtClkFreq ExtClkInfoLbl DivisorLabel ExtClkDivisor StepLbl ImmTrigLbl ManTrigLbl ExtTrigLbl"
 		Dim window As New Window
 		window.Run("UserWaveform", "ExternalClock", "ManTrig")
-		Assert.Equal("PointsLabel PointsData ExtClkLabel ExtClkFreq ExtClkInfoLbl DivisorLabel ExtClkDivisor ManTrigLbl", Shown(window,
-			"WaveformLabel StandardWave PointsLabel PointsData TraceFreqLbl Frequency ExtClkLabel ExtClkFreq ExtClkInfoLbl DivisorLabel ExtClkDivisor StepLbl ImmTrigLbl ManTrigLbl ExtTrigLbl"))
+		Assert.Equal("PointsLabel PointsData ExtClkLabel ExtClkFreq ExtClkInfoLbl DivisorLabel ExtClkDivisor ManTrigLbl", Shown(window, boxes))
 		Assert.False(window.Box("Points").Enabled)
 		window.Run("StandardWaveform", "StepClock", "ExtTrig")
-		Assert.Equal("WaveformLabel StandardWave StepLbl ExtTrigLbl", Shown(window,
-			"WaveformLabel StandardWave PointsLabel PointsData TraceFreqLbl Frequency ExtClkLabel ExtClkFreq ExtClkInfoLbl DivisorLabel ExtClkDivisor StepLbl ImmTrigLbl ManTrigLbl ExtTrigLbl"))
+		Assert.Equal("WaveformLabel StandardWave StepLbl ExtTrigLbl", Shown(window, boxes))
 		Assert.True(window.Box("Points").Enabled)
 		window.Run("InternalClock", "ImmTrig")
-		Assert.Equal("TraceFreqLbl Frequency ImmTrigLbl", Shown(window, "TraceFreqLbl Frequency ExtClkLabel ExtClkFreq StepLbl ImmTrigLbl ManTrigLbl ExtTrigLbl"))
+		Assert.Equal("WaveformLabel StandardWave TraceFreqLbl Frequency ImmTrigLbl", Shown(window, boxes))
 	End Sub
 End Class
