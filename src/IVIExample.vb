@@ -99,6 +99,7 @@ Public Class IVIExample
 			' Verify that a 34951A DAC module is installed in the selected slot
 			If InStr(Mod_type, "34951A") = 0 Then
 				MsgBox("Incorrect module in slot " & SlotNum.ToString & "; select the correct slot.", MsgBoxStyle.Critical, "34950A Example Program")
+				DataLogger.Close()
 				connected = False
 				Return
 			End If

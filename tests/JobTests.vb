@@ -54,7 +54,7 @@ Public Class JobTests
 		Try
 			Dim window As New Window
 			window.Run("ChanNum=3001", "RunProg")
-			Assert.Equal({"System.CardType 3 = 34921A", "MsgBox 34950A Example Program: Incorrect module in slot 3; select the correct slot."}, window.Lines().Skip(2))
+			Assert.Equal({"System.CardType 3 = 34921A", "MsgBox 34950A Example Program: Incorrect module in slot 3; select the correct slot.", "Close GPIB0::9::INSTR"}, window.Lines().Skip(2))
 		Finally
 			Environment.SetEnvironmentVariable("AG34980A_SLOTS", Nothing)
 		End Try
