@@ -30,7 +30,7 @@ Public Class IVIExample
 	''' <summary>
 	''' Indexes 0 to 512000, so the 512000-point cap in Parameters always fits.
 	''' </summary>
-	Dim UserDdataVal(512000) As Double
+	Dim UserDataVal(512000) As Double
 
 	''' <summary>
 	''' These visibility settings match the radio buttons checked by default in the designer
@@ -149,7 +149,7 @@ Public Class IVIExample
 			Else ' User generated trace
 				' Only the first PointsVal entries of the array were filled by Parameters on this
 				' run.
-				DacMod.Trace.CreateCustomFloat(SlotNum, "trace_name", PointsVal, UserDdataVal)
+				DacMod.Trace.CreateCustomFloat(SlotNum, "trace_name", PointsVal, UserDataVal)
 			End If
 			' Select the trace to be played
 			DacMod.Source.TraceName(ChanNum.Text) = "trace_name"
@@ -231,12 +231,12 @@ Public Class IVIExample
 	''' </summary>
 	Function Parameters() As Boolean
 		Dim bounds As Long
-		Dim mod_type As Integer
+		Dim MinPoints As Integer
 		Dim ExtClk As Double
 		Dim strDivisor As String
 		Dim LastPointsData As String
 		Dim CurrentPoint As String
-		Dim sign As Integer
+		Dim CommaPos As Integer
 		Dim compare As String
 		Dim compare1 As Double
 
@@ -279,9 +279,9 @@ Public Class IVIExample
 				' spaces.
 				LastPointsData = PointsData.Text
 				While InStr(LastPointsData, ",") <> 0
-					sign = InStr(LastPointsData, ",")
-					' InStr is 1-based, so sign - 1 characters are the text before the comma.
-					CurrentPoint = LastPointsData.Substring(0, sign - 1)
+					CommaPos = InStr(LastPointsData, ",")
+					' InStr is 1-based, so CommaPos - 1 characters are the text before the comma.
+					CurrentPoint = LastPointsData.Substring(0, CommaPos - 1)
 					If (Val(CurrentPoint) > 1.0) Or (Val(CurrentPoint) < -1.0) Then
 						MsgBox("Trace Data includes an incorrect value (" & CurrentPoint & "); enter the correct data values.", MsgBoxStyle.Critical, "34951A Example Program")
 						Parameters = False
@@ -289,9 +289,9 @@ Public Class IVIExample
 					End If
 					' An entry with more than 512001 values raises an exception, which the Catch
 					' below reports before ending the program.
-					UserDdataVal(bounds) = Val(CurrentPoint)
+					UserDataVal(bounds) = Val(CurrentPoint)
 					' Removes the value and its comma.
-					LastPointsData = LastPointsData.Remove(0, sign)
+					LastPointsData = LastPointsData.Remove(0, CommaPos)
 					bounds = bounds + 1
 				End While
 				' The value after the last comma, or the whole text when there is no comma, is
@@ -301,19 +301,19 @@ Public Class IVIExample
 					Parameters = False
 					Exit Function
 				End If
-				UserDdataVal(bounds) = Val(LastPointsData)
+				UserDataVal(bounds) = Val(LastPointsData)
 				bounds = bounds + 1
 				' Results in the retrieval of the total number of values entered by the user
 				PointsVal = bounds
-				mod_type = 2 ' Minimum number of points for waveform
+				MinPoints = 2 ' Minimum number of points for waveform
 			Else 'User selected to generate a standard waveform
 				PointsVal = Val(Points.Text)
-				mod_type = 8 ' Minimum number of points for waveform
+				MinPoints = 8 ' Minimum number of points for waveform
 			End If
 			' Verify that the current value is between 8 (2 for user generated waveform) and 512000
 			bounds = PointsVal
-			If bounds < mod_type Or bounds > 512000 Then
-				MsgBox("Incorrect number of points selected; use a value between " & mod_type.ToString & " and 512,000.", MsgBoxStyle.Critical, "34951A Example Program")
+			If bounds < MinPoints Or bounds > 512000 Then
+				MsgBox("Incorrect number of points selected; use a value between " & MinPoints.ToString & " and 512,000.", MsgBoxStyle.Critical, "34951A Example Program")
 				Parameters = False
 				Exit Function
 			End If
