@@ -121,7 +121,7 @@ Public Class IVIExample
 			'*************************************************
 			If (PointsVal > 30000) Then
 				'Display a message indicating how long it will take to load points to the 34951A memory
-				AcqTime = Val(PointsVal) / 18182  ' Approximate time is based in the number of points divided by 18182
+				AcqTime = PointsVal / 18182  ' Approximate time is based in the number of points divided by 18182
 				' Example: 40000 points / 18182 = 2.19998, shown as 2.2 seconds.
 				AcqTime = System.Math.Round(AcqTime, 1)
 				MsgBox("Loading " & PointsVal.ToString & " points into memory takes about: " & AcqTime.ToString & " seconds.", MsgBoxStyle.Information, "34951A Example Program")
@@ -326,14 +326,14 @@ Public Class IVIExample
 			ExtClk = Frequency.Text
 			' Runs for every clock source, even when the Frequency box is hidden. Limit is 200000
 			' / points: 100 points allow 2000 Hz, so the default 1e3 passes.
-			If Val(ExtClk) > Val(strDivisor) Then
+			If ExtClk > Val(strDivisor) Then
 				' The limit is shown with 5 decimals and its last digit lowered when above 5, so
 				' the suggestion does not exceed the limit: 30000 points give 6.66667, shown as
 				' 6.66666.
 				compare1 = System.Math.Round(Val(strDivisor), 5)
 				strDivisor = compare1.ToString
 				compare = strDivisor.Substring((Len(strDivisor) - 1), 1)
-				If Val(compare > 5) Then
+				If Val(compare) > 5 Then
 					compare = (Val(compare) - 1).ToString
 				End If
 				strDivisor = strDivisor.Remove(Len(strDivisor) - 1, 1) & compare
@@ -453,9 +453,9 @@ Public Class IVIExample
 
 		Try
 			DataLogger.Utility.ErrorQuery(errornum, errormessage)
-			errorflag = 0
+			errorflag = False
 			While (errornum <> 0)
-				errorflag = 1
+				errorflag = True
 				ermesg = "Error Number: " + errornum.ToString + Chr(10) + "Error Message: " + errormessage
 				MsgBox(ermesg, MsgBoxStyle.ApplicationModal + MsgBoxStyle.Information, "34950A Example Program")
 				DataLogger.Utility.ErrorQuery(errornum, errormessage)
